@@ -74,7 +74,7 @@ Public Class frmBoard
     ''' project's Resources folder, e.g. ...\Board\bin\Debug becomes ...\Board\Resources\. Replace
     ''' is case-sensitive, so other casings are left as they are.
     ''' </summary>
-    Dim ApplicationPath As String = Application.StartupPath.Replace("\bin\Debug", "").Replace("\bin\Release", "") & "\Resources\"
+    Friend Shared ApplicationPath As String = Application.StartupPath.Replace("\bin\Debug", "").Replace("\bin\Release", "") & "\Resources\"
     Dim SchedulePath As String
 
     Private Sub frmBoard_Load(sender As Object, e As EventArgs) Handles MyBase.Load

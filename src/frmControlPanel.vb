@@ -44,7 +44,7 @@ Public Class frmControlPanel
     Private Sub CheckBoxState()
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'The root node
         m_nodelist = m_xmld.SelectNodes("/customstatus/status")
@@ -75,7 +75,7 @@ Public Class frmControlPanel
     Private Sub MessageState()
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/customstatus/message1")
@@ -117,14 +117,14 @@ Public Class frmControlPanel
     Private Sub DuplicateRex()
 
         'Copies all files in the directory to resources-secondary location
-        My.Computer.FileSystem.CopyDirectory("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources", "C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources-Secondary", True)
+        My.Computer.FileSystem.CopyDirectory(frmBoard.ApplicationPath, frmBoard.ApplicationPath.TrimEnd("\"c) & "-Secondary", True)
 
     End Sub
 
     Private Sub InfoUpdateStatus()
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\controlpanelinfo.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "controlpanelinfo.xml")
 
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/info/nextservice")
@@ -175,7 +175,7 @@ Public Class frmControlPanel
     Private Sub CheckTxtUpdate()
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/customstatus/message1")
@@ -227,7 +227,7 @@ Public Class frmControlPanel
     Private Sub ParseNextService()
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\controlpanelinfo.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "controlpanelinfo.xml")
 
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/info/nextservice")
@@ -255,7 +255,7 @@ Public Class frmControlPanel
     Private Sub chkStatus1_Click(sender As Object, e As EventArgs) Handles chkStatus1.Click
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'If status is enabled change interface
         If chkStatus1.Checked Then
@@ -300,14 +300,14 @@ Public Class frmControlPanel
 
         ' The file is reloaded at the start of this handler, so message text saved since the last
         ' load is written back unchanged.
-        m_xmld.Save("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
     End Sub
 
     Private Sub chkStatus2_Click(sender As Object, e As EventArgs) Handles chkStatus2.Click
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'If status is enabled change interface
         If chkStatus2.Checked Then
@@ -348,7 +348,7 @@ Public Class frmControlPanel
 
         End If
 
-        m_xmld.Save("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
     End Sub
 
@@ -369,7 +369,7 @@ Public Class frmControlPanel
         End Select
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\controlpanelinfo.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "controlpanelinfo.xml")
 
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/info/nextservice")
@@ -379,14 +379,14 @@ Public Class frmControlPanel
             m_node.ChildNodes(7).InnerText = Platform
         Next
 
-        m_xmld.Save("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\controlpanelinfo.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "controlpanelinfo.xml")
 
     End Sub
 
     Private Sub btnSubmit1_Click(sender As Object, e As EventArgs) Handles btnSubmit1.Click
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'Submits message
         Message1 = txtStatus1.Text
@@ -399,14 +399,14 @@ Public Class frmControlPanel
             m_node.ChildNodes(0).InnerText = Message1
         Next
 
-        m_xmld.Save("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
     End Sub
 
     Private Sub btnSubmit2_Click(sender As Object, e As EventArgs) Handles btnSubmit2.Click
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'Submits message
         Message2 = txtStatus2.Text
@@ -419,14 +419,14 @@ Public Class frmControlPanel
             m_node.ChildNodes(0).InnerText = Message2
         Next
 
-        m_xmld.Save("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
     End Sub
 
     Private Sub btnClear1_Click(sender As Object, e As EventArgs) Handles btnClear1.Click
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/customstatus/message1")
@@ -440,14 +440,14 @@ Public Class frmControlPanel
             m_node.ChildNodes(0).InnerText = ""
         Next
 
-        m_xmld.Save("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
     End Sub
 
     Private Sub btnClear2_Click(sender As Object, e As EventArgs) Handles btnClear2.Click
 
         'Loads state manager
-        m_xmld.Load("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/customstatus/message2")
@@ -460,7 +460,7 @@ Public Class frmControlPanel
             m_node.ChildNodes(0).InnerText = ""
         Next
 
-        m_xmld.Save("C:\Users\BoardUser\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customstatusmessage.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customstatusmessage.xml")
 
     End Sub
 
@@ -511,10 +511,10 @@ Public Class frmControlPanel
 
         'Plays platform warning announcement according to selected platform
         If Platform = 5 + 2 Then
-            My.Computer.Audio.Play("C:\Users\BoardUser\Documents\Visual Studio\MetroSpec\Audio\Train Departing 7.wav")
+            My.Computer.Audio.Play(frmBoard.ApplicationPath & "Train Departing 7.wav")
         Else
             If Platform = 5 + 4 Then
-                My.Computer.Audio.Play("C:\Users\BoardUser\Documents\Visual Studio\MetroSpec\Audio\Train Departing 9.wav")
+                My.Computer.Audio.Play(frmBoard.ApplicationPath & "Train Departing 9.wav")
             End If
         End If
 

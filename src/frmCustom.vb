@@ -26,7 +26,7 @@ Public Class frmCustom
         ' Custom format is needed for the designer's CustomFormat to take effect; with Time format
         ' it is ignored.
         dtpScheduledTime.Format = DateTimePickerFormat.Custom
-        m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\servicelist.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "servicelist.xml")
         m_nodelist = m_xmld.SelectNodes("/servicelist/*")
         'Location and Destination pre-Program
         For Each m_node In m_nodelist
@@ -60,7 +60,7 @@ Public Class frmCustom
         chkCustomService.Checked = False
 
         'Disable Overrides
-        m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
         For Each m_node In m_nodelist
             ' In overridestatus, child 0 is the override flag, child 1 the custom-service flag and
@@ -73,10 +73,10 @@ Public Class frmCustom
         ' nothing. The file is reset only by the Save below.
         chkCustomService.Checked = CBool(False)
         chkCustomSB.Checked = CBool(False)
-        m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
 
         'Set Default Status MSG
-        m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         m_nodelist = m_xmld.SelectNodes("/nextdest/dest/destination")
         For Each m_node In m_nodelist
             ' Takes the status from the fourth child of the last destination node; with no node
@@ -349,7 +349,7 @@ Public Class frmCustom
             If Destination = "empty" Then
                 SetXML()
             Else
-                m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\servicelist.xml")
+                m_xmld.Load(frmBoard.ApplicationPath & "servicelist.xml")
 
                 Dim Path As String
                 Path = "/servicelist/" & Destination
@@ -381,7 +381,7 @@ Public Class frmCustom
         ' 24-hour text, so 2:05 PM becomes "14:05" even though the picker shows hh:mm tt.
         ScheduledTime = dtpScheduledTime.Value.ToString("HH:mm")
         If CustomSP = False Then
-            m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
             m_nodelist = m_xmld.SelectNodes("/nextdest/dest/destination")
             For Each m_node In m_nodelist
                 ' Child order inside destination is fixed: 0 service code, 1 scheduled time, 2
@@ -394,12 +394,12 @@ Public Class frmCustom
                 m_node.ChildNodes.Item(2).InnerText = CStr(numDepartingTime.Value)
                 m_node.ChildNodes.Item(3).InnerText = CStr(txtStatus.Text)
                 ' Saves once per destination node.
-                m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+                m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
             Next
         Else
             ' Custom mode leaves the service code and "to" of the normal destination as stored,
             ' and puts the typed name on the customstoppingpattern node instead.
-            m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
             m_nodelist = m_xmld.SelectNodes("/nextdest/dest/destination")
             For Each m_node In m_nodelist
                 m_node.ChildNodes.Item(1).InnerText = CStr(ScheduledTime)
@@ -412,7 +412,7 @@ Public Class frmCustom
                 m_node.Attributes.GetNamedItem("to").Value = CStr(txtCustomDestination.Text)
             Next
 
-            m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
         End If
     End Sub
 
@@ -427,7 +427,7 @@ Public Class frmCustom
     End Sub
 
     Private Sub UpdateOverrideStatus()
-        m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
         For Each m_node In m_nodelist
             ' The flag is stored as "True" or "False" by CStr. CBool on any other text throws
@@ -477,12 +477,12 @@ Public Class frmCustom
     End Sub
 
     Private Sub btnOverrideEnable_Click(sender As Object, e As EventArgs) Handles btnOverrideEnable.Click
-        m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
         For Each m_node In m_nodelist
             m_node.ChildNodes.Item(0).InnerText = CStr(True)
         Next
-        m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
         ' Rereads the saved file so the label and Submit button follow what was written.
         UpdateOverrideStatus()
     End Sub
@@ -491,7 +491,7 @@ Public Class frmCustom
         'Disable Override Board
         frmBoard.RemoveOverride()
         'Disable Override Form
-        m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
         For Each m_node In m_nodelist
             m_node.ChildNodes.Item(0).InnerText = CStr(False)
@@ -501,7 +501,7 @@ Public Class frmCustom
         ' Clearing the box raises CheckedChanged only if it was ticked; that handler then tells
         ' the other forms and writes the custom-service flag.
         chkCustomService.Checked = False
-        m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
 
         UpdateOverrideStatus()
     End Sub
@@ -524,7 +524,7 @@ Public Class frmCustom
 
 
             'Load last stored custom service
-            m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
             m_nodelist = m_xmld.SelectNodes("/nextdest/customstoppingpattern/destination")
             For Each m_node In m_nodelist
                 ' With several customstoppingpattern destination nodes, the last one's name is
@@ -548,13 +548,13 @@ Public Class frmCustom
         End If
 
         'Store if User is using the Default System or Custom Service into XML
-        m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
         For Each m_node In m_nodelist
             ' Child 1 records the mode as "True" or "False", the same text CBool reads back.
             m_node.ChildNodes.Item(1).InnerText = CStr(CustomSP)
         Next
-        m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
     End Sub
 
     Private Sub btnCustomSPshow_Click(sender As Object, e As EventArgs) Handles btnCustomSPshow.Click
@@ -564,25 +564,25 @@ Public Class frmCustom
     Private Sub chkCustomSB_CheckedChanged(sender As Object, e As EventArgs) Handles chkCustomSB.CheckedChanged
         'Show Custom Services BAR
         If chkCustomSB.Checked = True Then
-            m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
             m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
             For Each m_node In m_nodelist
                 ' Child 2 is the custom services bar flag. The Set button is shown only while it
                 ' is on.
                 m_node.ChildNodes.Item(2).InnerText = CStr(True)
             Next
-            m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
             btnSetCSB.Visible = True
         End If
 
         'Hide Custom Services BAR
         If chkCustomSB.Checked = False Then
-            m_xmld.Load("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
             m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
             For Each m_node In m_nodelist
                 m_node.ChildNodes.Item(2).InnerText = CStr(False)
             Next
-            m_xmld.Save("C:\Users\Operator\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+            m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
             btnSetCSB.Visible = False
         End If
     End Sub

@@ -21,7 +21,7 @@ Public Class frmCustomServicesBar
         m_xmld = New XmlDocument()
 
         'Loading XML file
-        m_xmld.Load("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
 
         'Obtaining data from XML file
         m_nodelist = m_xmld.SelectNodes("/nextdest/customsb/next")
@@ -71,7 +71,7 @@ Public Class frmCustomServicesBar
         lblPreviewDepartingTime2.Text = txtDeparting2.Text
 
         'Loading XML file
-        m_xmld.Load("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
 
         'Obtaining override status
         m_nodelist = m_xmld.SelectNodes("/nextdest/overridestatus")
@@ -108,7 +108,7 @@ Public Class frmCustomServicesBar
     Private Sub btnUpdate1_Click(sender As Object, e As EventArgs) Handles btnUpdate1.Click
 
         'Loading XML file
-        m_xmld.Load("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
 
         m_nodelist = m_xmld.SelectNodes("/nextdest/customsb/next")
 
@@ -124,7 +124,7 @@ Public Class frmCustomServicesBar
         Next
 
         'Saving changes
-        m_xmld.Save("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
     End Sub
 
     ''' <summary>
@@ -134,7 +134,7 @@ Public Class frmCustomServicesBar
     Private Sub btnUpdate2_Click(sender As Object, e As EventArgs) Handles btnUpdate2.Click
 
         'Loading XML file
-        m_xmld.Load("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
 
         m_nodelist = m_xmld.SelectNodes("/nextdest/customsb/following")
 
@@ -149,7 +149,7 @@ Public Class frmCustomServicesBar
         Next
 
         'Saving changes
-        m_xmld.Save("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
     End Sub
 
     ''' <summary>
@@ -158,7 +158,7 @@ Public Class frmCustomServicesBar
     Private Sub btnUpdateAll_Click(sender As Object, e As EventArgs) Handles btnUpdateAll.Click
 
         'Loading XML file
-        m_xmld.Load("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
 
 
         'FOR THE NEXT ONE
@@ -188,7 +188,7 @@ Public Class frmCustomServicesBar
         Next
 
         'Saving changes
-        m_xmld.Save("C:\Users\Public\Documents\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
     End Sub
 #End Region
 

@@ -18,7 +18,7 @@ Public Class frmCustomStoppingPtn
 
         m_xmld = New XmlDocument()
         ' Load throws if the file is missing or is not well-formed XML.
-        m_xmld.Load("C:\Users\Operator\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         ' If no destination element matches, the loop does not run and every box keeps its
         ' designer default of empty.
         m_nodelist = m_xmld.SelectNodes("/nextdest/customstoppingpattern/destination")
@@ -72,7 +72,7 @@ Public Class frmCustomStoppingPtn
     Private Sub btnSubmitSP_Click(sender As Object, e As EventArgs) Handles btnSubmitSP.Click
         ' Submits the user-inputted stopping pattern data into the XML file
 
-        m_xmld.Load("C:\Users\Operator\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         m_nodelist = m_xmld.SelectNodes("/nextdest/customstoppingpattern/destination")
 
         ' Every matching destination element receives the same 28 values.
@@ -113,7 +113,7 @@ Public Class frmCustomStoppingPtn
 
         ' The whole document is written back. On the next tick the timer reads these values again,
         ' so every box that was saved turns green.
-        m_xmld.Save("C:\Users\Operator\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
     End Sub
 
     ''' <summary>
@@ -161,7 +161,7 @@ Public Class frmCustomStoppingPtn
     Private Sub tmrTick_Tick(sender As Object, e As EventArgs) Handles tmrTick.Tick
         ' Turns the font of system-read and user-read stopping pattern data green if they are the same
 
-        m_xmld.Load("C:\Users\Operator\Documents\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\customdest.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
         ' A green box therefore means the box matches the file as it is now, including changes
         ' made by other code after this form loaded.
         m_nodelist = m_xmld.SelectNodes("/nextdest/customstoppingpattern/destination")

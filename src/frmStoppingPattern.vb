@@ -47,7 +47,7 @@ Public Class frmStoppingPattern
 
         ' The document is rebuilt and reloaded each tick, so edits to the file appear within about
         ' a second.
-        m_xmld.Load("C:\Users\Jordan Reed\OneDrive - Northfield College\NC2018\9DT2 - Digital Technology\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\controlpanelinfo.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "controlpanelinfo.xml")
         m_nodelist = m_xmld.SelectNodes("/info/nextservice") 'Primarily get the next service in the nextservice node so we can display it.
         ' If several nextservice nodes exist the last one wins; if none exist the fields keep the
         ' previous tick's values.
@@ -68,7 +68,7 @@ Public Class frmStoppingPattern
 
 
         'DEPARTURE BOARD SECTION
-        m_xmld.Load("C:\Users\Jordan Reed\OneDrive - Northfield College\NC2018\9DT2 - Digital Technology\Visual Studio\VisualBasic\Exp - DepartureBoard\Resources\servicelist.xml")
+        m_xmld.Load(frmBoard.ApplicationPath & "servicelist.xml")
 
         'This section is repeated from the TrainArrival file with a varying catch for the next destination:
         'Searches the service list XML file and filters only the appropriate service(s). (destination and servicetype)
