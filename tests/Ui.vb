@@ -1,0 +1,99 @@
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test the way the program runs: on a UI thread of its own, whose default form
+''' instances (My.Forms) are its own, with frmBoard.ApplicationPath pointing at a fresh copy of the
+''' shipped data folder. The forms talk only through that folder, so the tests run one at a time.
+''' </summary>
+Friend Module Ui
+
+    Private Failure As Exception
+
+    Friend ReadOnly Property Forms As Global.Exp___DepartureBoard.My.MyProject.MyForms
+        Get
+            Return Global.Exp___DepartureBoard.My.MyProject.Forms
+        End Get
+    End Property
+
+    Friend Sub Run(test As Action)
+        Dim folder = Path.Combine(Path.GetTempPath(), "departure-board-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder & "/Resources")
+        For Each file In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Resources"))
+            IO.File.Copy(file, folder & "/Resources/" & Path.GetFileName(file))
+        Next
+        ' The shape the program gives it: a folder ending in \Resources\ (MONO_IOMAP=all on Mono).
+        frmBoard.ApplicationPath = folder & "\Resources\"
+        Failure = Nothing
+
+        Dim outcome As ExceptionDispatchInfo = Nothing
+        Dim thread As New Thread(Sub()
+                                     AddHandler Application.ThreadException, AddressOf Record
+                                     Try
+                                         test()
+                                     Catch ex As Exception
+                                         outcome = ExceptionDispatchInfo.Capture(ex)
+                                     Finally
+                                         RemoveHandler Application.ThreadException, AddressOf Record
+                                         For Each form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                             form.Dispose()
+                                         Next
+                                     End Try
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        thread.Join()
+        Directory.Delete(folder, True)
+        outcome?.Throw()
+    End Sub
+
+    Private Sub Record(sender As Object, e As ThreadExceptionEventArgs)
+        Failure = e.Exception
+    End Sub
+
+    ''' <summary>
+    ''' Lets the forms' timers run until the condition holds; False when it still fails after the
+    ''' given time. An exception raised in a timer fails the test.
+    ''' </summary>
+    Friend Function WaitFor(condition As Func(Of Boolean), Optional seconds As Double = 20) As Boolean
+        Dim clock = Stopwatch.StartNew()
+        Do
+            Application.DoEvents()
+            If Failure IsNot Nothing Then ExceptionDispatchInfo.Capture(Failure).Throw()
+            If condition() Then Return True
+            Threading.Thread.Sleep(10)
+        Loop While clock.Elapsed.TotalSeconds < seconds
+        Return False
+    End Function
+
+    Friend Sub Pump(seconds As Double)
+        WaitFor(Function() False, seconds)
+    End Sub
+
+    ''' <summary>The path of a file in the test's data folder.</summary>
+    Friend Function DataFile(name As String) As String
+        Return frmBoard.ApplicationPath & name
+    End Function
+
+    ''' <summary>The text of the first node the XPath selects in a file of the data folder.</summary>
+    Friend Function Read(file As String, xpath As String) As String
+        Dim document As New XmlDocument()
+        document.Load(DataFile(file))
+        Return document.SelectSingleNode(xpath).InnerText
+    End Function
+
+    ''' <summary>Sets the text of the nodes the XPaths select in a file of the data folder.</summary>
+    Friend Sub Write(file As String, ParamArray pathsAndValues() As String)
+        Dim document As New XmlDocument()
+        document.Load(DataFile(file))
+        For i = 0 To pathsAndValues.Length - 1 Step 2
+            For Each node As XmlNode In document.SelectNodes(pathsAndValues(i))
+                node.InnerText = pathsAndValues(i + 1)
+            Next
+        Next
+        document.Save(DataFile(file))
+    End Sub
+
+End Module
