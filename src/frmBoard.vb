@@ -444,7 +444,7 @@ Public Class frmBoard
         'through the xmloutput sub/method to display the information accordingly.
 
         If NoServiceLeft = True Then 'Remove the board onto it's empty state.
-            Dest = "none"
+            Dest = "empty" 'XMLoutput shows the empty service list entry, then marks it "none".
             DepartingTime = "999"
             XMLoutput()
         End If
@@ -1011,6 +1011,17 @@ Public Class frmBoard
             End If
 
             If Cycle1 = True And Cycle2 = True And CustomStatus2 = True Then
+                ' Message 1 may have been skipped, so this phase hides the next services itself.
+                lblNextTitle.Visible = False
+                lblNextDest.Visible = False
+                lblNextScheduled.Visible = False
+                lblNextDeparting.Visible = False
+                lblNextServiceType.Visible = False
+                lblNextDepartingTime.Visible = False
+
+                If CustomSB = False Then
+                    lblStatus.Visible = True
+                End If
                 lblStatus.Text = CustomMsg2
                 tmrMessageInterval.Enabled = True
 

@@ -96,4 +96,42 @@ Friend Module Ui
         document.Save(DataFile(file))
     End Sub
 
+    ''' <summary>
+    ''' Writes the same timetable to the three files, so the board finds it at any hour. Each entry
+    ''' is minutes from now (kept within today), destination key, pattern key and East Richmond
+    ''' flag. Returns the entries' HH:mm times.
+    ''' </summary>
+    Friend Function WriteTimetable(ParamArray entries() As (Minutes As Integer, Dest As String, Pattern As String, EastRichmond As Integer)) As String()
+        Dim now = Date.Now
+        Dim times = entries.Select(Function(e, i) now.Date.AddMinutes(Math.Max(0, Math.Min(now.Hour * 60 + now.Minute + e.Minutes, 23 * 60 + 55 + i))).ToString("HH:mm")).ToArray()
+        Dim xml = String.Concat(entries.Select(Function(e, i) $"<s{times(i).Replace(":", "")}><d>{e.Dest}</d><t>{times(i)}</t><p>{e.Pattern}</p><e>{e.EastRichmond}</e></s{times(i).Replace(":", "")}>"))
+        For Each block In {"m", "a", "e"}
+            IO.File.WriteAllText(DataFile("schedule-platform9-" & block & ".xml"), "<schedule>" & xml & "</schedule>")
+        Next
+        Return times
+    End Function
+
+    ''' <summary>Minutes from the current minute to an HH:mm time today.</summary>
+    Friend Function MinutesTo(time As String) As Integer
+        Return CInt((Date.Parse(time) - Date.Parse(Date.Now.ToString("HH:mm"))).TotalMinutes)
+    End Function
+
+    ''' <summary>From a minute before 23:47, when the board stops showing timetable departures, to midnight.</summary>
+    Friend Function LateEvening() As Boolean
+        Return Date.Now.ToString("HHmm") > "2345"
+    End Function
+
+    ''' <summary>Shows the board (its Load runs) and waits for its first refresh.</summary>
+    Friend Function ShowBoard() As frmBoard
+        Dim board = Forms.frmBoard
+        board.Show()
+        Assert.True(WaitFor(Function() Read("controlpanelinfo.xml", "/info/nextservice/updated") = "True"))
+        Return board
+    End Function
+
+    ''' <summary>A user's click on a check box: it toggles and raises Click.</summary>
+    Friend Sub ClickCheckBox(box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
 End Module
