@@ -240,8 +240,8 @@ Public Class frmControlPanel
             lblNextStype.Text = m_node.ChildNodes.Item(2).InnerText
             lblNextDeparting.Text = m_node.ChildNodes.Item(3).InnerText
 
-            'If service is not present, sets status messages as three dots
-            If lblNextDest.Text = "none" Then
+            'If service is not present (the board then reports an empty destination), sets status messages as three dots
+            If lblNextDest.Text = "" Then
                 lblNextSch.Text = "..."
                 lblNextDest.Text = "..."
                 lblNextStype.Text = "..."
