@@ -4,12 +4,16 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs each test the way the program runs: on a UI thread of its own, whose default form
-''' instances (My.Forms) are its own, with frmBoard.ApplicationPath pointing at a fresh copy of the
-''' shipped data folder. The forms talk only through that folder, so the tests run one at a time.
+''' Runs each test the way the program runs: on one UI thread (as under Mono a designer-enabled
+''' timer only ticks on the thread that first made a window), with frmBoard.ApplicationPath
+''' pointing at a fresh copy of the shipped data folder. Every form is disposed after a test, so
+''' the next one gets new default instances (My.Forms). The forms talk only through the data
+''' folder, so the tests run one at a time.
 ''' </summary>
 Friend Module Ui
 
+    Private ReadOnly Tests As New Concurrent.BlockingCollection(Of Action)
+    Private UiThread As Thread
     Private Failure As Exception
 
     Friend ReadOnly Property Forms As Global.Exp___DepartureBoard.My.MyProject.MyForms
@@ -26,31 +30,43 @@ Friend Module Ui
         Next
         ' The shape the program gives it: a folder ending in \Resources\ (MONO_IOMAP=all on Mono).
         frmBoard.ApplicationPath = folder & "\Resources\"
-        Failure = Nothing
+
+        If UiThread Is Nothing Then
+            UiThread = New Thread(Sub()
+                                      AddHandler Application.ThreadException, Sub(sender, e) Failure = e.Exception
+                                      For Each action In Tests.GetConsumingEnumerable()
+                                          action()
+                                      Next
+                                  End Sub) With {.IsBackground = True}
+            UiThread.SetApartmentState(ApartmentState.STA)
+            UiThread.Start()
+        End If
 
         Dim outcome As ExceptionDispatchInfo = Nothing
-        Dim thread As New Thread(Sub()
-                                     AddHandler Application.ThreadException, AddressOf Record
-                                     Try
-                                         test()
-                                     Catch ex As Exception
-                                         outcome = ExceptionDispatchInfo.Capture(ex)
-                                     Finally
-                                         RemoveHandler Application.ThreadException, AddressOf Record
-                                         For Each form In Application.OpenForms.Cast(Of Form)().ToArray()
-                                             form.Dispose()
-                                         Next
-                                     End Try
-                                 End Sub)
-        thread.SetApartmentState(ApartmentState.STA)
-        thread.Start()
-        thread.Join()
+        Using finished As New ManualResetEventSlim()
+            Tests.Add(Sub()
+                          Failure = Nothing
+                          Try
+                              test()
+                          Catch ex As Exception
+                              outcome = ExceptionDispatchInfo.Capture(ex)
+                          Finally
+                              DisposeForms()
+                              finished.Set()
+                          End Try
+                      End Sub)
+            finished.Wait()
+        End Using
         Directory.Delete(folder, True)
         outcome?.Throw()
     End Sub
 
-    Private Sub Record(sender As Object, e As ThreadExceptionEventArgs)
-        Failure = e.Exception
+    ''' <summary>Disposes every default form instance, shown or not, and every open form.</summary>
+    Private Sub DisposeForms()
+        Dim instances = GetType(Global.Exp___DepartureBoard.My.MyProject.MyForms).GetFields().Select(Function(field) TryCast(field.GetValue(Forms), Form))
+        For Each form In instances.Concat(Application.OpenForms.Cast(Of Form)()).Where(Function(f) f IsNot Nothing).ToArray()
+            form.Dispose()
+        Next
     End Sub
 
     ''' <summary>
