@@ -98,23 +98,23 @@ Public Class frmCustom
 
         If cmbDestination.Text = "CityLoop" Then
             cmbServiceType.Items.Remove("Limited Express")
-            cmbServiceType.Items.Remove("Limtied Express 2")
-            cmbServiceType.Items.Remove("Limtied Express 3")
-            cmbServiceType.Items.Remove("Limtied Express 4")
-            cmbServiceType.Items.Remove("Limtied Express 5")
-            cmbServiceType.Items.Remove("Limtied Express 6")
-            cmbServiceType.Items.Remove("Limtied Express 7")
-            cmbServiceType.Items.Remove("Limtied Express 8")
+            cmbServiceType.Items.Remove("Limited Express 2")
+            cmbServiceType.Items.Remove("Limited Express 3")
+            cmbServiceType.Items.Remove("Limited Express 4")
+            cmbServiceType.Items.Remove("Limited Express 5")
+            cmbServiceType.Items.Remove("Limited Express 6")
+            cmbServiceType.Items.Remove("Limited Express 7")
+            cmbServiceType.Items.Remove("Limited Express 8")
         End If
         If cmbDestination.Text = "FlindersSt" Then
             cmbServiceType.Items.Remove("Limited Express")
-            cmbServiceType.Items.Remove("Limtied Express 2")
-            cmbServiceType.Items.Remove("Limtied Express 3")
-            cmbServiceType.Items.Remove("Limtied Express 4")
-            cmbServiceType.Items.Remove("Limtied Express 5")
-            cmbServiceType.Items.Remove("Limtied Express 6")
-            cmbServiceType.Items.Remove("Limtied Express 7")
-            cmbServiceType.Items.Remove("Limtied Express 8")
+            cmbServiceType.Items.Remove("Limited Express 2")
+            cmbServiceType.Items.Remove("Limited Express 3")
+            cmbServiceType.Items.Remove("Limited Express 4")
+            cmbServiceType.Items.Remove("Limited Express 5")
+            cmbServiceType.Items.Remove("Limited Express 6")
+            cmbServiceType.Items.Remove("Limited Express 7")
+            cmbServiceType.Items.Remove("Limited Express 8")
         End If
         ' Restores every pattern this destination allows. The Contains test keeps entries from
         ' being added twice, and re-added entries go to the end of the list.
@@ -184,13 +184,13 @@ Public Class frmCustom
             If cmbServiceType.Items.Contains("Limited Express") = False Then
                 cmbServiceType.Items.Add("Limited Express")
             End If
-            cmbServiceType.Items.Remove("Limtied Express 2")
-            cmbServiceType.Items.Remove("Limtied Express 3")
-            cmbServiceType.Items.Remove("Limtied Express 4")
-            cmbServiceType.Items.Remove("Limtied Express 5")
-            cmbServiceType.Items.Remove("Limtied Express 6")
-            cmbServiceType.Items.Remove("Limtied Express 7")
-            cmbServiceType.Items.Remove("Limtied Express 8")
+            cmbServiceType.Items.Remove("Limited Express 2")
+            cmbServiceType.Items.Remove("Limited Express 3")
+            cmbServiceType.Items.Remove("Limited Express 4")
+            cmbServiceType.Items.Remove("Limited Express 5")
+            cmbServiceType.Items.Remove("Limited Express 6")
+            cmbServiceType.Items.Remove("Limited Express 7")
+            cmbServiceType.Items.Remove("Limited Express 8")
         End If
         If cmbDestination.Text = "Alamein" Then
             If cmbServiceType.Items.Contains("Stops All Stations") = False Then
@@ -200,12 +200,12 @@ Public Class frmCustom
                 cmbServiceType.Items.Add("Limited Express")
             End If
             cmbServiceType.Items.Remove("Limited Express 2")
-            cmbServiceType.Items.Remove("Limtied Express 3")
-            cmbServiceType.Items.Remove("Limtied Express 4")
-            cmbServiceType.Items.Remove("Limtied Express 5")
-            cmbServiceType.Items.Remove("Limtied Express 6")
-            cmbServiceType.Items.Remove("Limtied Express 7")
-            cmbServiceType.Items.Remove("Limtied Express 8")
+            cmbServiceType.Items.Remove("Limited Express 3")
+            cmbServiceType.Items.Remove("Limited Express 4")
+            cmbServiceType.Items.Remove("Limited Express 5")
+            cmbServiceType.Items.Remove("Limited Express 6")
+            cmbServiceType.Items.Remove("Limited Express 7")
+            cmbServiceType.Items.Remove("Limited Express 8")
         End If
         If cmbDestination.Text = "GlenWaverley" Then
             If cmbServiceType.Items.Contains("Stops All Stations") = False Then
@@ -215,26 +215,26 @@ Public Class frmCustom
                 cmbServiceType.Items.Add("Limited Express")
             End If
             cmbServiceType.Items.Remove("Limited Express 2")
-            cmbServiceType.Items.Remove("Limtied Express 3")
-            cmbServiceType.Items.Remove("Limtied Express 4")
-            cmbServiceType.Items.Remove("Limtied Express 5")
-            cmbServiceType.Items.Remove("Limtied Express 6")
-            cmbServiceType.Items.Remove("Limtied Express 7")
-            cmbServiceType.Items.Remove("Limtied Express 8")
+            cmbServiceType.Items.Remove("Limited Express 3")
+            cmbServiceType.Items.Remove("Limited Express 4")
+            cmbServiceType.Items.Remove("Limited Express 5")
+            cmbServiceType.Items.Remove("Limited Express 6")
+            cmbServiceType.Items.Remove("Limited Express 7")
+            cmbServiceType.Items.Remove("Limited Express 8")
         End If
         ' Only "Limited Express" is offered here; Stops All Stations is taken out.
-        If cmbDestination.Text = "UpperFentreeGully" Then
+        If cmbDestination.Text = "UpperFerntreeGully" Then
             If cmbServiceType.Items.Contains("Limited Express") = False Then
                 cmbServiceType.Items.Add("Limited Express")
             End If
             cmbServiceType.Items.Remove("Stops All Stations")
             cmbServiceType.Items.Remove("Limited Express 2")
-            cmbServiceType.Items.Remove("Limtied Express 3")
-            cmbServiceType.Items.Remove("Limtied Express 4")
-            cmbServiceType.Items.Remove("Limtied Express 5")
-            cmbServiceType.Items.Remove("Limtied Express 6")
-            cmbServiceType.Items.Remove("Limtied Express 7")
-            cmbServiceType.Items.Remove("Limtied Express 8")
+            cmbServiceType.Items.Remove("Limited Express 3")
+            cmbServiceType.Items.Remove("Limited Express 4")
+            cmbServiceType.Items.Remove("Limited Express 5")
+            cmbServiceType.Items.Remove("Limited Express 6")
+            cmbServiceType.Items.Remove("Limited Express 7")
+            cmbServiceType.Items.Remove("Limited Express 8")
         End If
 
     End Sub
@@ -287,8 +287,8 @@ Public Class frmCustom
             If cmbDestination.Items.Contains("GlenWaverley") = False Then
                 cmbDestination.Items.Add("GlenWaverley")
             End If
-            If cmbDestination.Items.Contains("UpperFentreeGully") = False Then
-                cmbDestination.Items.Add("UpperFentreeGully")
+            If cmbDestination.Items.Contains("UpperFerntreeGully") = False Then
+                cmbDestination.Items.Add("UpperFerntreeGully")
             End If
         End If
         If cmbServiceType.Text = "Limited Express" Then
@@ -309,8 +309,8 @@ Public Class frmCustom
             If cmbDestination.Items.Contains("GlenWaverley") = False Then
                 cmbDestination.Items.Add("GlenWaverley")
             End If
-            If cmbDestination.Items.Contains("UpperFentreeGully") = False Then
-                cmbDestination.Items.Add("UpperFentreeGully")
+            If cmbDestination.Items.Contains("UpperFerntreeGully") = False Then
+                cmbDestination.Items.Add("UpperFerntreeGully")
             End If
         End If
         ' Patterns 2 to 8 offer only Belgrave and Lilydale.
@@ -326,7 +326,7 @@ Public Class frmCustom
             cmbDestination.Items.Remove("Blackburn")
             cmbDestination.Items.Remove("Alamein")
             cmbDestination.Items.Remove("GlenWaverley")
-            cmbDestination.Items.Remove("UpperFentreeGully")
+            cmbDestination.Items.Remove("UpperFerntreeGully")
             If cmbDestination.Items.Contains("Belgrave") = False Then
                 cmbDestination.Items.Add("Belgrave")
             End If
@@ -498,10 +498,11 @@ Public Class frmCustom
             ' The custom services bar flag in child 2 is left as stored.
             m_node.ChildNodes.Item(1).InnerText = CStr(False)
         Next
-        ' Clearing the box raises CheckedChanged only if it was ticked; that handler then tells
-        ' the other forms and writes the custom-service flag.
-        chkCustomService.Checked = False
         m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
+        ' Clearing the box raises CheckedChanged only if it was ticked; that handler then tells
+        ' the other forms and writes the custom-service flag. It reloads the file, so it comes after
+        ' the Save above, which would otherwise be lost.
+        chkCustomService.Checked = False
 
         UpdateOverrideStatus()
     End Sub
