@@ -129,7 +129,7 @@ Public Class frmControlPanel
         'Gets root node
         m_nodelist = m_xmld.SelectNodes("/info/nextservice")
         For Each m_node In m_nodelist
-            ' Index 6 of nextservice is the updated flag and index 7 holds the platform, so adding
+            ' Index 6 of nextservice is the updated flag and index 8 holds the platform, so adding
             ' or reordering XML children shifts both.
             InfoUpdated = m_node.ChildNodes.Item(6).InnerText
         Next
@@ -376,7 +376,7 @@ Public Class frmControlPanel
         For Each m_node In m_nodelist
             ' Platform is written even when the combobox text matched neither case, and then the
             ' previous value is kept.
-            m_node.ChildNodes(7).InnerText = Platform
+            m_node.ChildNodes(8).InnerText = Platform
         Next
 
         m_xmld.Save(frmBoard.ApplicationPath & "controlpanelinfo.xml")

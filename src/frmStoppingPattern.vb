@@ -77,7 +77,7 @@ Public Class frmStoppingPattern
             ' Dest and Stype become element names, e.g. Dest "abc" with Stype
             ' "stoppingallstations" gives "/servicelist/abc/stoppingallstations".
             xmlnodelistSearch = "/servicelist/" & Dest & "/" & Stype
-            If Dest = "empty" Then 'stopselectionpanel passes empty as an override to select an empty node - set it to location and provide a return code
+            If Dest = "none" Then 'the board writes none when nothing departs: select the service list's empty entry
                 xmlnodelistSearch = "/servicelist/empty"
             End If
             m_nodelist = m_xmld.SelectNodes(xmlnodelistSearch)

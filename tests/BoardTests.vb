@@ -185,7 +185,7 @@ Public Class BoardTests
                    Assert.True(WaitFor(Function() Read("controlpanelinfo.xml", "//updated") = "True"))
                    Dim info As New XmlDocument()
                    info.Load(DataFile("controlpanelinfo.xml"))
-                   Assert.Equal({"Belgrave", "10:15", "Limited Express", "...", "limitedexpress2", "0", "True", "Belgrave"},
+                   Assert.Equal({"Belgrave", "10:15", "Limited Express", "...", "limitedexpress2", "0", "True", "Belgrave", "9"},
                                 info.SelectNodes("/info/nextservice/*").Cast(Of XmlNode)().Select(Function(node) node.InnerText))
                End Sub)
     End Sub

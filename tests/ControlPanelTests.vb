@@ -70,7 +70,10 @@ Public Class ControlPanelTests
                    Next
 
                    Dim panel = ShowControlPanel()
+                   Assert.True(WaitFor(Function() Read("controlpanelinfo.xml", "//updated") = "True"))
+                   Dim dest = Read("controlpanelinfo.xml", "//dest")
                    panel.cmbPlatform.SelectedIndex = panel.cmbPlatform.Items.IndexOf("Platform 7")
+                   Assert.Equal({"7", dest}, {Read("controlpanelinfo.xml", "//platform"), Read("controlpanelinfo.xml", "//dest")})
                    panel.btnPlatformWA.PerformClick()
 
                    ' The stand-in writes what it is sent in blocks, so two seconds of sound are played and one checked.
@@ -116,6 +119,12 @@ Public Class ControlPanelTests
                    Forms.frmCustom.chkCustomService.Checked = False
                    Assert.False(view.lblCustomSP.Visible)
                    Assert.True(panel.btnViewStoppingPtn.Enabled)
+
+                   ' No departure: the view shows the service list's empty entry.
+                   Write("customdest.xml", "//override", "True", "/nextdest/dest/destination/@to", "empty")
+                   Assert.True(WaitFor(Function() Forms.frmBoard.picIconNoTrains.Visible))
+                   Assert.True(WaitFor(Function() view.lblPtn2.Text = "" AndAlso view.lblPtn27.Text = "" AndAlso view.lblPtn2.BackColor.ToArgb() = Color.White.ToArgb()))
+                   Assert.True(view.Visible)
                End Sub)
     End Sub
 
