@@ -989,17 +989,7 @@ Public Class frmBoard
             End If
 
             If Cycle1 = True And Cycle2 = False And CustomStatus1 = True Then
-                lblNextTitle.Visible = False
-                lblNextDest.Visible = False
-                lblNextScheduled.Visible = False
-                lblNextDeparting.Visible = False
-                lblNextServiceType.Visible = False
-                lblNextDepartingTime.Visible = False
-
-                If CustomSB = False Then
-                    lblStatus.Visible = True
-                End If
-                lblStatus.Text = CustomMsg1
+                ShowStatusMessage(CustomMsg1)
                 tmrMessageInterval.Enabled = True
 
                 If MessageRefreshIndex = 10 Then
@@ -1011,18 +1001,7 @@ Public Class frmBoard
             End If
 
             If Cycle1 = True And Cycle2 = True And CustomStatus2 = True Then
-                ' Message 1 may have been skipped, so this phase hides the next services itself.
-                lblNextTitle.Visible = False
-                lblNextDest.Visible = False
-                lblNextScheduled.Visible = False
-                lblNextDeparting.Visible = False
-                lblNextServiceType.Visible = False
-                lblNextDepartingTime.Visible = False
-
-                If CustomSB = False Then
-                    lblStatus.Visible = True
-                End If
-                lblStatus.Text = CustomMsg2
+                ShowStatusMessage(CustomMsg2)
                 tmrMessageInterval.Enabled = True
 
                 If MessageRefreshIndex = 10 Then
@@ -1035,6 +1014,24 @@ Public Class frmBoard
                 Cycle2 = False
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A message phase: hides the next services and shows the message in the status line. Each
+    ''' message phase does it itself, as message 1's phase may have been skipped.
+    ''' </summary>
+    Private Sub ShowStatusMessage(Message As String)
+        lblNextTitle.Visible = False
+        lblNextDest.Visible = False
+        lblNextScheduled.Visible = False
+        lblNextDeparting.Visible = False
+        lblNextServiceType.Visible = False
+        lblNextDepartingTime.Visible = False
+
+        If CustomSB = False Then
+            lblStatus.Visible = True
+        End If
+        lblStatus.Text = Message
     End Sub
 
     ''' <summary>
