@@ -81,9 +81,6 @@ Public Class frmStoppingPattern
                 xmlnodelistSearch = "/servicelist/empty"
             End If
             m_nodelist = m_xmld.SelectNodes(xmlnodelistSearch)
-            If Dest = "empty" Then
-                Dest = "none"
-            End If
         End If
 
         ' Each matched node needs at least 27 children, or Item returns Nothing and InnerText
