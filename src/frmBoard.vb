@@ -137,6 +137,8 @@ Public Class frmBoard
 
             If CustomStatus1 = True Or CustomStatus2 = True Then
                 CustomStatus = True
+            Else
+                CustomStatus = False
             End If
         Next
     End Sub
@@ -204,10 +206,10 @@ Public Class frmBoard
             'For this sub, it parses information regarding the time tables to find the most current and upcoming train departing.
             'This overall knowledge regarding the time then will lead to the station display information to change accordingly.
             ItemParse = ItemParse + 1 'This value is to loop thru each node until present. It will only be in effect while it is not 0.
-            Dim NextDest = m_node.ChildNodes.Item(ItemParse).Name 'This determines the next parsenode value.
+            Dim NextDest = m_node.ChildNodes.Item(ItemParse)?.Name 'This determines the next parsenode value. Nothing once the scan has passed the last entry.
             ' Removes every lowercase s, so an entry named s0612 gives "0612" and CalcSch 612.
             ' Entry names must hold no other lowercase s.
-            NextDest = NextDest.Replace("s", "") 'Removes the S from the node string. Shifted.
+            NextDest = NextDest?.Replace("s", "") 'Removes the S from the node string. Shifted.
             CalcSch = NextDest
 
             'In case the first time stated in the XML file is not within reach of the current time,
@@ -215,7 +217,8 @@ Public Class frmBoard
             'of the last departure for today, output an empty departure board by setting "Dest" to "empty"
 
             'To use this, put in the most latest time for when it will be empty, due to the nature of the code here, it has to be added one minute.
-            If CalcTime > 2346 Then
+            'Past the last entry of the loaded file, the board is empty as well until a later file is loaded.
+            If CalcTime > 2346 Or NextDest Is Nothing Then
                 NoServiceLeft = True
                 ObtainSuccessful = 1
                 ScheduleBlockValue = 2
@@ -234,6 +237,8 @@ Public Class frmBoard
                 ObtainSuccessful = 1 'Allow values to be sent to the display.
                 ScheduleBlockValue = 2
                 ParseScheduleBlock()
+            ElseIf ItemParse > -1 Then 'The entry has gone and no pass has run (its output sets ItemParse to -1): check the next entry now.
+                ObtainAutoDest()
             End If
         Next
     End Sub
@@ -244,12 +249,13 @@ Public Class frmBoard
         If NoServiceLeft = True Then
             ScheduleBlockValue = 3
             ParseScheduleBlock()
+            Exit Sub
         End If
 
         For Each m_node In m_nodelist
             ItemParse = ItemParse + 1 'This value is to loop thru each node until present. It will only be in effect while it is not 0.
-            Dim NextDest = m_node.ChildNodes.Item(ItemParse).Name 'This determines the next parsenode value.
-            NextDest = NextDest.Replace("s", "") 'Removes the S from the node string. Shifted from ObtainAutoDest to here.
+            Dim NextDest = m_node.ChildNodes.Item(ItemParse)?.Name 'This determines the next parsenode value. Nothing past the last entry, so the path selects nothing.
+            NextDest = NextDest?.Replace("s", "") 'Removes the S from the node string. Shifted from ObtainAutoDest to here.
             ' Rebuilds an XPath to the entry, e.g. s0630 gives "/schedule/s0630", which
             ' ParseNextServiceDetails selects.
             NextServiceDestination = "/schedule/s" & NextDest
@@ -264,12 +270,13 @@ Public Class frmBoard
         If NoServiceLeft = True Then 'This forces the system to change information to nothing, as it is present within the method.
             ScheduleBlockValue = 4
             ParseScheduleBlock()
+            Exit Sub
         End If
 
         For Each m_node In m_nodelist
             ItemParse = ItemParse + 1 'This value is to loop thru each node until present. It will only be in effect while it is not 0.
-            Dim NextDest = m_node.ChildNodes.Item(ItemParse).Name 'This determines the next parsenode value.
-            NextDest = NextDest.Replace("s", "") 'Removes the S from the node string.
+            Dim NextDest = m_node.ChildNodes.Item(ItemParse)?.Name 'This determines the next parsenode value. Nothing past the last entry, so the path selects nothing.
+            NextDest = NextDest?.Replace("s", "") 'Removes the S from the node string.
             NextServiceDestination2 = "/schedule/s" & NextDest
             ScheduleBlockValue = 4
             ParseScheduleBlock()
@@ -352,16 +359,16 @@ Public Class frmBoard
     End Sub
 
     Private Sub ParseNextServiceDetails()
-        If NoServiceLeft = True Then
+        If NoServiceLeft = True OrElse m_xmld.SelectNodes(NextServiceDestination).Count = 0 Then 'No service, or no entry after the ones before it: a blank row.
             NextServiceDest = ""
             NextServiceSch = ""
             NextServiceType = ""
-            NextServiceDepartingTime = ""
+            NextServiceDepartingTime = "999" 'Over 60, so the row's minutes are hidden.
 
             ScheduleBlockValue = 5
         End If
 
-        If CurrentTime <= 2346 Then 'Limit this to a specific time, so when it's past time it won't parse.
+        If CurrentTime <= 2346 And NoServiceLeft = False Then 'Limit this to a specific time, so when it's past time (or no service is left) it won't parse.
             m_nodelist = m_xmld.SelectNodes(NextServiceDestination)
 
             For Each m_node In m_nodelist
@@ -395,11 +402,11 @@ Public Class frmBoard
     End Sub
 
     Private Sub ParseNextServiceDetails2()
-        If NoServiceLeft = True Then
+        If NoServiceLeft = True OrElse m_xmld.SelectNodes(NextServiceDestination2).Count = 0 Then 'No service, or no entry after the ones before it: a blank row.
             NextServiceDest2 = ""
             NextServiceSch2 = ""
             NextServiceType2 = ""
-            NextServiceDepartingTime2 = ""
+            NextServiceDepartingTime2 = "999" 'Over 60, so the row's minutes are hidden.
 
             ScheduleBlockValue = 6
         End If
@@ -409,7 +416,7 @@ Public Class frmBoard
         CurrentTime = TimeOfDay.ToString("HH:mm")
         CurrentTime = CurrentTime.Replace(":", "")
 
-        If CurrentTime <= 2346 Then 'Limit this to a specific time, so when it's past time it won't parse.
+        If CurrentTime <= 2346 And NoServiceLeft = False Then 'Limit this to a specific time, so when it's past time (or no service is left) it won't parse.
             m_nodelist = m_xmld.SelectNodes(NextServiceDestination2)
 
             For Each m_node In m_nodelist
@@ -447,6 +454,7 @@ Public Class frmBoard
             Dest = "empty" 'XMLoutput shows the empty service list entry, then marks it "none".
             DepartingTime = "999"
             XMLoutput()
+            Exit Sub
         End If
 
         If CalcTime > 2346 Then

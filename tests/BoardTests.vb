@@ -30,6 +30,24 @@ Public Class BoardTests
     End Sub
 
     <Fact>
+    Public Sub GoneEntriesAreAllSkippedInOneRefreshTheLastEntryHasBlankRowsAfterItAndPastItTheBoardIsEmpty()
+        Ui.Run(Sub()
+                   If LateEvening() Then Return
+                   Dim gone = Enumerable.Range(1, 150).Reverse().Select(Function(minutes) (-minutes, "Lilydale", "stoppingallstations", 0)).ToArray()
+                   WriteTimetable(gone.Concat({(10, "Belgrave", "stoppingallstations", 0)}).ToArray())
+                   Dim board = ShowBoard()
+
+                   Assert.True(WaitFor(Function() board.lblDestination.Text = "Belgrave", 5))
+                   Assert.Equal({"", "", "", ""}, {board.lblNextDest.Text, board.lblNextScheduled.Text, board.lblNextDest2.Text, board.lblNextScheduled2.Text})
+                   Assert.False(board.lblNextDepartingTime.Visible OrElse board.lblNextDepartingTime2.Visible)
+
+                   WriteTimetable(gone)
+                   Assert.True(WaitFor(Function() board.picIconNoTrains.Visible, 5))
+                   Assert.False(board.lblDestination.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyDestinationShowsNoDepartures()
         Ui.Run(Sub()
                    WriteTimetable((10, "empty", "stoppingallstations", 0), (20, "Belgrave", "stoppingallstations", 0), (30, "Lilydale", "stoppingallstations", 0))
