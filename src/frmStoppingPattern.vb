@@ -81,6 +81,8 @@ Public Class frmStoppingPattern
                 xmlnodelistSearch = "/servicelist/empty"
             End If
             m_nodelist = m_xmld.SelectNodes(xmlnodelistSearch)
+        Else 'no destination: the empty entry too, not the control panel nodes still in m_nodelist
+            m_nodelist = m_xmld.SelectNodes("/servicelist/empty")
         End If
 
         ' Each matched node needs at least 27 children, or Item returns Nothing and InnerText

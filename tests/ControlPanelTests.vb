@@ -98,6 +98,11 @@ Public Class ControlPanelTests
     <Fact>
     Public Sub TheStoppingPatternViewShowsTheBoardsDepartureOrTheCustomServiceNotice()
         Ui.Run(Sub()
+                   ' No destination reported yet: the service list's empty entry.
+                   Write("controlpanelinfo.xml", "//dest", "")
+                   Forms.frmStoppingPattern.Show()
+                   Assert.True(WaitFor(Function() Forms.frmStoppingPattern.lblPtn2.BackColor.ToArgb() = Color.White.ToArgb() AndAlso Forms.frmStoppingPattern.lblPtn2.Text = ""))
+
                    WriteTimetable((10, "Lilydale", "stoppingallstations", 1), (20, "Belgrave", "stoppingallstations", 0), (30, "Alamein", "stoppingallstations", 0))
                    Dim panel = ShowControlPanel()
                    Assert.True(WaitFor(Function() panel.btnViewStoppingPtn.Enabled))
