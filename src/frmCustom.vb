@@ -84,11 +84,13 @@ Public Class frmCustom
             txtStatus.Text = m_node.ChildNodes.Item(3).InnerText
         Next
 
+        ' Reads the stored override, so the label and Submit follow it from the start.
+        UpdateOverrideStatus()
     End Sub
 
     Private Sub cmbDestination_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDestination.SelectedIndexChanged
-        ' Enables Submit again after a failed ServiceCheck disabled it.
-        btnSubmit.Enabled = True
+        ' Enables Submit again after a failed ServiceCheck disabled it, while the override is active.
+        btnSubmit.Enabled = [Override]
         Destination = cmbDestination.Text
         ' Stored as "empty" so ServiceCheck skips the service list lookup and writes straight
         ' away.
@@ -97,6 +99,9 @@ Public Class frmCustom
         End If
 
         If cmbDestination.Text = "CityLoop" Then
+            If cmbServiceType.Items.Contains("Stops All Stations") = False Then
+                cmbServiceType.Items.Add("Stops All Stations")
+            End If
             cmbServiceType.Items.Remove("Limited Express")
             cmbServiceType.Items.Remove("Limited Express 2")
             cmbServiceType.Items.Remove("Limited Express 3")
@@ -107,6 +112,9 @@ Public Class frmCustom
             cmbServiceType.Items.Remove("Limited Express 8")
         End If
         If cmbDestination.Text = "FlindersSt" Then
+            If cmbServiceType.Items.Contains("Stops All Stations") = False Then
+                cmbServiceType.Items.Add("Stops All Stations")
+            End If
             cmbServiceType.Items.Remove("Limited Express")
             cmbServiceType.Items.Remove("Limited Express 2")
             cmbServiceType.Items.Remove("Limited Express 3")
@@ -240,7 +248,7 @@ Public Class frmCustom
     End Sub
 
     Private Sub cmbServiceType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbServiceType.SelectedIndexChanged
-        btnSubmit.Enabled = True
+        btnSubmit.Enabled = [Override]
         ' Text outside these cases leaves ServiceType as it was.
         Select Case cmbServiceType.Text
             Case "Stops All Stations"

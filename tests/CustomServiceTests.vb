@@ -21,6 +21,8 @@ Public Class CustomServiceTests
     Public Sub EnableOverrideActivatesSubmitAndDisableClearsTheOverrideAndCustomService()
         Ui.Run(Sub()
                    Dim custom = ShowCustom()
+                   Assert.Equal("Inactive", custom.lblOverrideStatus.Text)
+                   Assert.False(custom.btnSubmit.Enabled)
                    custom.btnOverrideEnable.PerformClick()
                    Assert.Equal("True", Read("customdest.xml", "//override"))
                    Assert.Equal("Active", custom.lblOverrideStatus.Text)
@@ -34,6 +36,8 @@ Public Class CustomServiceTests
                    Assert.False(custom.btnSubmit.Enabled)
                    Assert.False(custom.chkCustomService.Checked)
                    Assert.True(Forms.frmBoard.lblDestination.Visible)
+                   Choose(custom.cmbDestination, "Lilydale")
+                   Assert.False(custom.btnSubmit.Enabled)
                End Sub)
     End Sub
 
@@ -56,6 +60,8 @@ Public Class CustomServiceTests
                    Assert.Equal(9, custom.cmbServiceType.Items.Count)
                    Choose(custom.cmbDestination, "UpperFerntreeGully")
                    Assert.Equal({"Limited Express"}, Items(custom.cmbServiceType))
+                   Choose(custom.cmbDestination, "CityLoop")
+                   Assert.Equal({"Stops All Stations"}, Items(custom.cmbServiceType))
                End Sub)
     End Sub
 
