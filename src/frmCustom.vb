@@ -16,11 +16,11 @@ Public Class frmCustom
     Private m_xmld As System.Xml.XmlDocument
     Private m_nodelist As System.Xml.XmlNodeList
     Private m_node As System.Xml.XmlNode
-    Dim [Override] As Boolean
+    Dim Override As Boolean
     Dim CustomSP As Boolean
     Dim ServiceCheckSuccess As Boolean
 
-    Private Sub BoardControl_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmCustom_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Access XML File
         m_xmld = New Xml.XmlDocument
         ' Custom format is needed for the designer's CustomFormat to take effect; with Time format
@@ -71,8 +71,8 @@ Public Class frmCustom
         Next
         ' The boxes start unchecked, so these assignments raise no CheckedChanged and write
         ' nothing. The file is reset only by the Save below.
-        chkCustomService.Checked = CBool(False)
-        chkCustomSB.Checked = CBool(False)
+        chkCustomService.Checked = False
+        chkCustomSB.Checked = False
         m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
 
         'Set Default Status MSG
@@ -90,7 +90,7 @@ Public Class frmCustom
 
     Private Sub cmbDestination_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDestination.SelectedIndexChanged
         ' Enables Submit again after a failed ServiceCheck disabled it, while the override is active.
-        btnSubmit.Enabled = [Override]
+        btnSubmit.Enabled = Override
         Destination = cmbDestination.Text
         ' Stored as "empty" so ServiceCheck skips the service list lookup and writes straight
         ' away.
@@ -248,7 +248,7 @@ Public Class frmCustom
     End Sub
 
     Private Sub cmbServiceType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbServiceType.SelectedIndexChanged
-        btnSubmit.Enabled = [Override]
+        btnSubmit.Enabled = Override
         ' Text outside these cases leaves ServiceType as it was.
         Select Case cmbServiceType.Text
             Case "Stops All Stations"
@@ -366,7 +366,7 @@ Public Class frmCustom
                 For Each m_node In m_nodelist 'cycles through the amount of children the bottommost nodes have. 
                     ' ServiceType holds the element name, not the display text, e.g.
                     ' "limitedexpress2" for "Limited Express 2".
-                    If ServiceType = CStr(m_node.Name) Then
+                    If ServiceType = m_node.Name Then
                         ServiceCheckSuccess = True 'all criteria met - ready to write to file
                     End If
                 Next
@@ -394,13 +394,13 @@ Public Class frmCustom
             For Each m_node In m_nodelist
                 ' Child order inside destination is fixed: 0 service code, 1 scheduled time, 2
                 ' minutes until departure, 3 status message.
-                m_node.Attributes.GetNamedItem("to").Value = CStr(Destination)
-                m_node.ChildNodes.Item(0).InnerText = CStr(ServiceType)
-                m_node.ChildNodes.Item(1).InnerText = CStr(ScheduledTime)
+                m_node.Attributes.GetNamedItem("to").Value = Destination
+                m_node.ChildNodes.Item(0).InnerText = ServiceType
+                m_node.ChildNodes.Item(1).InnerText = ScheduledTime
                 ' Reads the spinner directly rather than the DepartingTime field. With no decimal
                 ' places a value of 5 is written as "5".
                 m_node.ChildNodes.Item(2).InnerText = CStr(numDepartingTime.Value)
-                m_node.ChildNodes.Item(3).InnerText = CStr(txtStatus.Text)
+                m_node.ChildNodes.Item(3).InnerText = txtStatus.Text
                 ' Saves once per destination node.
                 m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
             Next
@@ -410,14 +410,14 @@ Public Class frmCustom
             m_xmld.Load(frmBoard.ApplicationPath & "customdest.xml")
             m_nodelist = m_xmld.SelectNodes("/nextdest/dest/destination")
             For Each m_node In m_nodelist
-                m_node.ChildNodes.Item(1).InnerText = CStr(ScheduledTime)
+                m_node.ChildNodes.Item(1).InnerText = ScheduledTime
                 m_node.ChildNodes.Item(2).InnerText = CStr(numDepartingTime.Value)
-                m_node.ChildNodes.Item(3).InnerText = CStr(txtStatus.Text)
+                m_node.ChildNodes.Item(3).InnerText = txtStatus.Text
             Next
 
             m_nodelist = m_xmld.SelectNodes("/nextdest/customstoppingpattern/destination")
             For Each m_node In m_nodelist
-                m_node.Attributes.GetNamedItem("to").Value = CStr(txtCustomDestination.Text)
+                m_node.Attributes.GetNamedItem("to").Value = txtCustomDestination.Text
             Next
 
             m_xmld.Save(frmBoard.ApplicationPath & "customdest.xml")
@@ -440,17 +440,16 @@ Public Class frmCustom
         For Each m_node In m_nodelist
             ' The flag is stored as "True" or "False" by CStr. CBool on any other text throws
             ' InvalidCastException.
-            [Override] = CBool(m_node.ChildNodes.Item(0).InnerText)
-            If [Override] = True Then
+            Override = CBool(m_node.ChildNodes.Item(0).InnerText)
+            If Override = True Then
                 lblOverrideStatus.Text = "Active"
                 lblOverrideStatus.ForeColor = Color.FromArgb(0, 255, 0)
                 ' Submit is enabled only while the file says override is active.
                 btnSubmit.Enabled = True
             End If
-            If [Override] = False Then
+            If Override = False Then
                 lblOverrideStatus.Text = "Inactive"
-                ' Arguments are alpha, red, green, blue, so this is opaque red.
-                lblOverrideStatus.ForeColor = Color.FromArgb(&HFF, &HFF, &H0, &H0)
+                lblOverrideStatus.ForeColor = Color.FromArgb(255, 0, 0)
                 btnSubmit.Enabled = False
             End If
         Next
@@ -459,27 +458,22 @@ Public Class frmCustom
     Private Sub UpdatePanel()
         m_nodelist = m_xmld.SelectNodes("/nextdest/dest/destination")
         For Each m_node In m_nodelist
-            Dim tempDestination As String = CStr(m_node.Attributes.GetNamedItem("to").Value) 'Reads XML node named to's value
-            Dim tempServiceType As String = CStr(m_node.ChildNodes.Item(0).InnerText) 'Reads XML node first item in node
-            Dim tempScheduledTime As Boolean = CBool(m_node.ChildNodes.Item(1).InnerText = ScheduledTime)
-            Dim tempDepartingTime As Boolean = CBool(m_node.ChildNodes.Item(2).InnerText = DepartingTime)
-            Dim tempStatusMsg As Boolean = CBool(m_node.ChildNodes.Item(3).InnerText = StatusMsg)
-            Destination = tempDestination
-            ServiceType = tempServiceType
-            ScheduledTime = CStr(tempScheduledTime)
-            DepartingTime = CInt(tempDepartingTime)
-            StatusMsg = CStr(tempStatusMsg)
+            Destination = m_node.Attributes.GetNamedItem("to").Value 'Reads XML node named to's value
+            ServiceType = m_node.ChildNodes.Item(0).InnerText 'Reads XML node first item in node
+            ScheduledTime = CStr(m_node.ChildNodes.Item(1).InnerText = ScheduledTime)
+            DepartingTime = CInt(m_node.ChildNodes.Item(2).InnerText = DepartingTime)
+            StatusMsg = CStr(m_node.ChildNodes.Item(3).InnerText = StatusMsg)
         Next
-        cmbDestination.SelectedIndex = CInt(cmbDestination.FindString(Destination).ToString)
+        cmbDestination.SelectedIndex = cmbDestination.FindString(Destination)
         If ServiceType <> "" Then
             If ServiceType = "stoppingallstations" Then
-                cmbServiceType.SelectedIndex = CInt(cmbServiceType.FindString("Stops All Stations").ToString)
+                cmbServiceType.SelectedIndex = cmbServiceType.FindString("Stops All Stations")
             End If
             If ServiceType = "limitedexpress" Then
-                cmbServiceType.SelectedIndex = CInt(cmbServiceType.FindString("Limited Express").ToString)
+                cmbServiceType.SelectedIndex = cmbServiceType.FindString("Limited Express")
             End If
             If ServiceType = "limitedexpress2" Then
-                cmbServiceType.SelectedIndex = CInt(cmbServiceType.FindString("Limited Express 2(except Laburnum - Belgrave)").ToString)
+                cmbServiceType.SelectedIndex = cmbServiceType.FindString("Limited Express 2(except Laburnum - Belgrave)")
             End If
         End If
     End Sub
@@ -538,7 +532,7 @@ Public Class frmCustom
             For Each m_node In m_nodelist
                 ' With several customstoppingpattern destination nodes, the last one's name is
                 ' shown.
-                txtCustomDestination.Text = CStr(m_node.Attributes.GetNamedItem("to").Value)
+                txtCustomDestination.Text = m_node.Attributes.GetNamedItem("to").Value
             Next
 
             'Update Other UIs
