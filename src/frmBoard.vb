@@ -170,19 +170,14 @@ Public Class frmBoard
             m_nodelist = m_xmld.SelectNodes("/nextdest/dest/destination")
 
             For Each m_node In m_nodelist
-                Dim Dest As String = m_node.Attributes.GetNamedItem("to").Value
-                Dim Stype As String = m_node.ChildNodes.Item(0).InnerText
-                Dim Scheduled As String = m_node.ChildNodes.Item(1).InnerText
-                Dim Depart As String = m_node.ChildNodes.Item(2).InnerText
-                Dim Status As String = m_node.ChildNodes.Item(3).InnerText
+                Dest = m_node.Attributes.GetNamedItem("to").Value
+                Stype = m_node.ChildNodes.Item(0).InnerText
+                ScheduledTime = m_node.ChildNodes.Item(1).InnerText
+                ' The minutes are converted to Integer here, so non-numeric text throws.
+                DepartingTime = m_node.ChildNodes.Item(2).InnerText
+                StatusMsg = m_node.ChildNodes.Item(3).InnerText
 
                 m_xmld.Load(ApplicationPath & "servicelist.xml") 'Reload the XML stream for the program to use.
-                Me.Dest = Dest
-                Me.Stype = Stype
-                Me.ScheduledTime = Scheduled
-                ' Depart is converted to Integer here, so non-numeric text throws.
-                Me.DepartingTime = Depart
-                Me.StatusMsg = Status
                 XMLoutput()
             Next
         Else 'This else statement is to only run when the application is not overriden.
@@ -372,14 +367,10 @@ Public Class frmBoard
             m_nodelist = m_xmld.SelectNodes(NextServiceDestination)
 
             For Each m_node In m_nodelist
-                Dim NextServiceDest As String = m_node.ChildNodes.Item(0).InnerText
-                Dim NextServiceSch As String = m_node.ChildNodes.Item(1).InnerText
-                Dim NextServiceType As String = m_node.ChildNodes.Item(2).InnerText
+                NextServiceDest = m_node.ChildNodes.Item(0).InnerText
+                NextServiceSch = m_node.ChildNodes.Item(1).InnerText
+                NextServiceType = m_node.ChildNodes.Item(2).InnerText
                 NextExemptEastRichmond = m_node.ChildNodes.Item(3).InnerText
-
-                Me.NextServiceDest = NextServiceDest
-                Me.NextServiceSch = NextServiceSch
-                Me.NextServiceType = NextServiceType
 
                 CalcNextDepartingTime = NextServiceSch
                 CurrentTime = TimeOfDay.ToString("HH:mm")
@@ -420,14 +411,10 @@ Public Class frmBoard
             m_nodelist = m_xmld.SelectNodes(NextServiceDestination2)
 
             For Each m_node In m_nodelist
-                Dim NextServiceDest As String = m_node.ChildNodes.Item(0).InnerText
-                Dim NextServiceSch As String = m_node.ChildNodes.Item(1).InnerText
-                Dim NextServiceType As String = m_node.ChildNodes.Item(2).InnerText
+                NextServiceDest2 = m_node.ChildNodes.Item(0).InnerText
+                NextServiceSch2 = m_node.ChildNodes.Item(1).InnerText
+                NextServiceType2 = m_node.ChildNodes.Item(2).InnerText
                 NextExemptEastRichmond2 = m_node.ChildNodes.Item(3).InnerText
-
-                Me.NextServiceDest2 = NextServiceDest
-                Me.NextServiceSch2 = NextServiceSch
-                Me.NextServiceType2 = NextServiceType
 
                 CalcNextDepartingTime2 = NextServiceSch2
                 CurrentTime = TimeOfDay.ToString("HH:mm")
@@ -466,17 +453,13 @@ Public Class frmBoard
 
             For Each m_node In m_nodelist
                 ' Child 0 is the destination, child 1 the HH:mm scheduled time, child 2 the
-                ' service pattern key and child 3 the East Richmond flag, whatever the local names
-                ' suggest. Child 3 must be numeric text, or the conversion to Integer throws.
-                Dim NextService As String = m_node.ChildNodes.Item(0).InnerText
-                Dim Service As String = m_node.ChildNodes.Item(1).InnerText
-                Dim ServicePattern As String = m_node.ChildNodes.Item(2).InnerText
-                Dim ExemptEastRichmond As Integer = m_node.ChildNodes.Item(3).InnerText
+                ' service pattern key and child 3 the East Richmond flag. Child 3 must be numeric
+                ' text, or the conversion to Integer throws.
+                Dest = m_node.ChildNodes.Item(0).InnerText
+                ScheduledTime = m_node.ChildNodes.Item(1).InnerText
+                Stype = m_node.ChildNodes.Item(2).InnerText
+                ExemptEastRichmond = m_node.ChildNodes.Item(3).InnerText
 
-                Me.Dest = NextService
-                Me.Stype = ServicePattern
-                Me.ScheduledTime = Service
-                Me.ExemptEastRichmond = ExemptEastRichmond
                 CalcDepartingTime = ScheduledTime
 
                 CurrentTime = TimeOfDay.ToString("HH:mm")
