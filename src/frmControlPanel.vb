@@ -110,11 +110,11 @@ Public Class frmControlPanel
 
         ' The timer keeps the default interval of 100 ms, so the whole Resources folder is copied
         ' over Resources-Secondary, overwriting existing files, about ten times a second.
-        DuplicateRex()
+        DuplicateResources()
 
     End Sub
 
-    Private Sub DuplicateRex()
+    Private Sub DuplicateResources()
 
         'Copies all files in the directory to resources-secondary location
         My.Computer.FileSystem.CopyDirectory(frmBoard.ApplicationPath, frmBoard.ApplicationPath.TrimEnd("\"c) & "-Secondary", True)
@@ -189,11 +189,11 @@ Public Class frmControlPanel
             ' available only after an edit and shows Updated again on the first tick after saving.
             If CustomMessagetxt = txtStatus1.Text Then
                 lblTxtUpdate1.Text = "Updated"
-                lblTxtUpdate1.ForeColor = Color.FromArgb((0), (255), (0))
+                lblTxtUpdate1.ForeColor = Color.FromArgb(0, 255, 0)
                 btnSubmit1.Enabled = False
             Else
                 lblTxtUpdate1.Text = "Not Updated"
-                lblTxtUpdate1.ForeColor = Color.FromArgb((255), (0), (0))
+                lblTxtUpdate1.ForeColor = Color.FromArgb(255, 0, 0)
                 btnSubmit1.Enabled = True
             End If
 
@@ -209,11 +209,11 @@ Public Class frmControlPanel
 
             If CustomMessagetxt = txtStatus2.Text Then
                 lblTxtUpdate2.Text = "Updated"
-                lblTxtUpdate2.ForeColor = Color.FromArgb((0), (255), (0))
+                lblTxtUpdate2.ForeColor = Color.FromArgb(0, 255, 0)
                 btnSubmit2.Enabled = False
             Else
                 lblTxtUpdate2.Text = "Not Updated"
-                lblTxtUpdate2.ForeColor = Color.FromArgb((255), (0), (0))
+                lblTxtUpdate2.ForeColor = Color.FromArgb(255, 0, 0)
                 btnSubmit2.Enabled = True
             End If
 
@@ -264,7 +264,7 @@ Public Class frmControlPanel
             Status1Enabled = True
 
             'Changes display of status to green
-            chkStatus1.ForeColor = Color.FromArgb((0), (255), (0))
+            chkStatus1.ForeColor = Color.FromArgb(0, 255, 0)
 
             'Gets root node
             m_nodelist = m_xmld.SelectNodes("/customstatus/status")
@@ -284,7 +284,7 @@ Public Class frmControlPanel
                 Status1Enabled = False
 
                 'Changes display of status to black
-                chkStatus1.ForeColor = Color.FromArgb((0), (0), (0))
+                chkStatus1.ForeColor = Color.FromArgb(0, 0, 0)
 
                 'Gets root node
                 m_nodelist = m_xmld.SelectNodes("/customstatus/status")
@@ -316,7 +316,7 @@ Public Class frmControlPanel
             Status2Enabled = True
 
             'Changes display of status to green
-            chkStatus2.ForeColor = Color.FromArgb((0), (255), (0))
+            chkStatus2.ForeColor = Color.FromArgb(0, 255, 0)
 
             'Gets root node
             m_nodelist = m_xmld.SelectNodes("/customstatus/status")
@@ -334,7 +334,7 @@ Public Class frmControlPanel
                 Status2Enabled = False
 
                 'Changes display of status to black
-                chkStatus2.ForeColor = Color.FromArgb((0), (0), (0))
+                chkStatus2.ForeColor = Color.FromArgb(0, 0, 0)
 
                 'Gets root node
                 m_nodelist = m_xmld.SelectNodes("/customstatus/status")
