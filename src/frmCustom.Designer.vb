@@ -37,7 +37,7 @@ Partial Class frmCustom
         Me.dtpScheduledTime = New System.Windows.Forms.DateTimePicker()
         Me.numDepartingTime = New System.Windows.Forms.NumericUpDown()
         Me.lblSubHeading4 = New System.Windows.Forms.Label()
-        Me.lblSubHeafing3 = New System.Windows.Forms.Label()
+        Me.lblSubHeading3 = New System.Windows.Forms.Label()
         Me.cmbServiceType = New System.Windows.Forms.ComboBox()
         Me.lblSubHeading2 = New System.Windows.Forms.Label()
         Me.lblSubHeading1 = New System.Windows.Forms.Label()
@@ -76,7 +76,7 @@ Partial Class frmCustom
         Me.grpCustomNextService.Controls.Add(Me.dtpScheduledTime)
         Me.grpCustomNextService.Controls.Add(Me.numDepartingTime)
         Me.grpCustomNextService.Controls.Add(Me.lblSubHeading4)
-        Me.grpCustomNextService.Controls.Add(Me.lblSubHeafing3)
+        Me.grpCustomNextService.Controls.Add(Me.lblSubHeading3)
         Me.grpCustomNextService.Controls.Add(Me.cmbServiceType)
         Me.grpCustomNextService.Controls.Add(Me.lblSubHeading2)
         Me.grpCustomNextService.Controls.Add(Me.lblSubHeading1)
@@ -208,16 +208,16 @@ Partial Class frmCustom
         Me.lblSubHeading4.Text = "Departing in"
         Me.lblSubHeading4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'lblSubHeafing3
+        'lblSubHeading3
         '
-        Me.lblSubHeafing3.BackColor = System.Drawing.Color.Cornsilk
-        Me.lblSubHeafing3.Font = New System.Drawing.Font("Google Sans", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblSubHeafing3.Location = New System.Drawing.Point(6, 216)
-        Me.lblSubHeafing3.Name = "lblSubHeafing3"
-        Me.lblSubHeafing3.Size = New System.Drawing.Size(311, 33)
-        Me.lblSubHeafing3.TabIndex = 7
-        Me.lblSubHeafing3.Text = "Scheduled Time"
-        Me.lblSubHeafing3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblSubHeading3.BackColor = System.Drawing.Color.Cornsilk
+        Me.lblSubHeading3.Font = New System.Drawing.Font("Google Sans", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSubHeading3.Location = New System.Drawing.Point(6, 216)
+        Me.lblSubHeading3.Name = "lblSubHeading3"
+        Me.lblSubHeading3.Size = New System.Drawing.Size(311, 33)
+        Me.lblSubHeading3.TabIndex = 7
+        Me.lblSubHeading3.Text = "Scheduled Time"
+        Me.lblSubHeading3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'cmbServiceType
         '
@@ -362,7 +362,7 @@ Partial Class frmCustom
     Friend WithEvents lblSubHeading1 As Label
     Friend WithEvents cmbDestination As ComboBox
     Friend WithEvents lblSubHeading4 As Label
-    Friend WithEvents lblSubHeafing3 As Label
+    Friend WithEvents lblSubHeading3 As Label
     Friend WithEvents dtpScheduledTime As DateTimePicker
     Friend WithEvents numDepartingTime As NumericUpDown
     Friend WithEvents txtStatus As TextBox

@@ -93,7 +93,7 @@ Public Class frmCustomServicesBar
 
         If CSBstatus = True Then
 
-            ENableCSB()
+            EnableCSB()
 
         End If
 
@@ -200,7 +200,7 @@ Public Class frmCustomServicesBar
 
     End Sub
 
-    Private Sub ENableCSB()
+    Private Sub EnableCSB()
 
         lblDisabledWT.Visible = False
 

@@ -76,7 +76,7 @@ Public Class frmCustomStoppingPtn
         m_nodelist = m_xmld.SelectNodes("/nextdest/customstoppingpattern/destination")
 
         ' Every matching destination element receives the same 28 values.
-        For Each Me.m_node In m_nodelist
+        For Each m_node In m_nodelist
 
             ' Writes must use the same child order as Load. A box left empty saves an empty
             ' element rather than removing it.
